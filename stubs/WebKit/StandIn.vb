@@ -42,7 +42,7 @@ Namespace Mono.WebKit
         Inherits ProxyAttribute
 
         Public Overrides Function CreateInstance(serverType As Type) As MarshalByRefObject
-            Return New StandIn(serverType, New Engine()).GetTransparentProxy()
+            Return New StandIn(GetType(IWebBrowser), New Engine()).GetTransparentProxy()
         End Function
     End Class
 End Namespace
