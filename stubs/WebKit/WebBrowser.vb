@@ -21,8 +21,6 @@ Namespace Mono.WebKit
             Return True
         End Function
 
-        Public ReadOnly Property Initialized As Boolean = True
-
         Public ReadOnly Property Navigation As INavigation
             Get
                 Return New StandIn(GetType(INavigation), Me).GetTransparentProxy()
