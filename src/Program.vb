@@ -11,6 +11,8 @@ Partial Public Class Program
         Dim Resp As HttpWebResponse = Request.GetResponse()
         Dim ReadStream As New StreamReader(Resp.GetResponseStream())
         Dim SourceCode As String = ReadStream.ReadToEnd
+        ReadStream.Close()
+        Resp.Close()
         GetSrc = SourceCode
     End Function
 
@@ -26,7 +28,11 @@ Partial Public Class Program
 
     Private Sub VersionKontrol()
         Dim Surum As String
-        Surum = GetSrc("http://localhost//Guncellemeler/" & My.Forms.Program.Text & "/surum.txt")
+        Try
+            Surum = GetSrc("http://localhost//Guncellemeler/" & My.Forms.Program.Text & "/surum.txt")
+        Catch ex As WebException
+            Exit Sub
+        End Try
         If Surum.Contains(Application.ProductVersion) Then
         Else
             MsgBox("Programın yeni sürümü çıktı, indiriliyor, lütfen bekleyin...", MsgBoxStyle.Information, "Eski Sürüm")
@@ -51,7 +57,7 @@ Partial Public Class Program
             SteamID64Label.Text = ""
             ProfilLinkiLabel.Text = ""
         End If
-        If InStr(IIf(SteamLinkiText.SelectionStart + SteamLinkiText.SelectionLength = 0 Or SteamLinkiText.SelectionStart + SteamLinkiText.SelectionLength = Len(SteamLinkiText.Text), 1, SteamLinkiText.SelectionStart + SteamLinkiText.SelectionLength), SteamLinkiText.Text, " ", CompareMethod.Text) = 0 Then
+        If InStr(1, SteamLinkiText.Text, " ", CompareMethod.Text) = 0 Then
             If SteamLinkiText.Text = "" Then
                 BilgiLabel.BackColor = Color.Red
                 BilgiLabel.Text = "Steam Linki kısmı boş bırakılamaz!"
@@ -82,7 +88,9 @@ Partial Public Class Program
         End If
         Exit Sub
 L0:
-        SteamIDButton1()
+        Enabled = True
+        BilgiLabel.BackColor = Color.Red
+        BilgiLabel.Text = "Arama sayfası yüklenemedi, lütfen tekrar deneyin!"
 
     End Sub
 

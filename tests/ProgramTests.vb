@@ -108,3 +108,18 @@ Public Class ProgramTests
         Assert.Equal({"steam://friends/add/76561198000000002"}, File.ReadAllLines(log))
     End Sub
 End Class
+
+' The form Program while no server answers: it starts without the version check, and a search reports that it failed.
+Public Class ProgramWithoutServerTests
+    <Fact>
+    Public Sub StartsAndReportsFailedSearch()
+        Dim form = My.Forms.Program
+        form.Show()
+        Assert.True(form.Visible)
+        form.SteamLinkiText.Text = "steamcommunity.com/id/ahmet"
+        form.SteamIDButton.PerformClick()
+        Assert.True(form.Enabled)
+        Assert.Equal("Arama sayfası yüklenemedi, lütfen tekrar deneyin!", form.BilgiLabel.Text)
+        form.Close()
+    End Sub
+End Class

@@ -43,9 +43,14 @@ Namespace Mono.WebKit
             End If
             RaiseEvent LoadStarted(Me, New LoadStartedEventArgs(url, ""))
             Dim html As New HtmlDocument()
-            Using client As New Net.WebClient With {.Encoding = Text.Encoding.UTF8}
-                html.LoadHtml(client.DownloadString(address))
-            End Using
+            Try
+                Using client As New Net.WebClient With {.Encoding = Text.Encoding.UTF8}
+                    html.LoadHtml(client.DownloadString(address))
+                End Using
+            Catch ex As Net.WebException
+                ' As a browser does, a page that can't be had is shown as an error page of the engine's own.
+                html.LoadHtml("<html><body>" & HtmlEntity.Entitize(ex.Message) & "</body></html>")
+            End Try
             Me.url = url
             page = New Element(Me, html.DocumentNode)
             RaiseEvent LoadFinished(Me, New LoadFinishedEventArgs(url))
