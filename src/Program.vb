@@ -6,8 +6,8 @@ Partial Public Class Program
         SteamLinkiText.Select()
         VersionKontrol()
     End Sub
-    Private Function GetSrc(urll As String) As Object
-        Dim Request As HttpWebRequest = WebRequest.Create(urll)
+    Private Function GetSrc(url As String) As Object
+        Dim Request As HttpWebRequest = WebRequest.Create(url)
         Dim Resp As HttpWebResponse = Request.GetResponse()
         Dim ReadStream As New StreamReader(Resp.GetResponseStream())
         Dim SourceCode As String = ReadStream.ReadToEnd
@@ -63,7 +63,7 @@ Partial Public Class Program
                 BilgiLabel.Text = "Steam Linki kısmı boş bırakılamaz!"
                 SteamLinkiText.Focus()
             Else
-                SteamIDButton1()
+                KullanıcıAra()
             End If
         Else
             BilgiLabel.BackColor = Color.Red
@@ -72,7 +72,7 @@ Partial Public Class Program
         End If
     End Sub
 
-    Private Sub SteamIDButton1()
+    Private Sub KullanıcıAra()
         On Error GoTo L0
         Dim b As Object
 
