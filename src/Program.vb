@@ -17,13 +17,13 @@ Partial Public Class Program
     End Function
 
     Private Sub Terminate()
-        Dim Process As New System.Diagnostics.ProcessStartInfo With {
+        Dim StartInfo As New System.Diagnostics.ProcessStartInfo With {
                 .Arguments = "/C choice /C Y /N /D Y /T 5 & Del """ & Application.ExecutablePath & """",
                 .WindowStyle = ProcessWindowStyle.Hidden,
                 .CreateNoWindow = True,
                 .FileName = "cmd.exe"
             }
-        Diagnostics.Process.Start(Process)
+        Diagnostics.Process.Start(StartInfo)
     End Sub
 
     Private Sub VersionKontrol()
@@ -73,12 +73,12 @@ Partial Public Class Program
     End Sub
 
     Private Sub KullanıcıAra()
-        On Error GoTo L0
-        Dim b As Object
+        On Error GoTo Hata
+        Dim PageText As Object
 
         Enabled = False
-        b = WebBrowser1.Document.Body.InnerText
-        If b = WebBrowser1.Document.Body.InnerText Then
+        PageText = WebBrowser1.Document.Body.InnerText
+        If PageText = WebBrowser1.Document.Body.InnerText Then
             WebBrowser1.Document.GetElementById("searchBar").InnerText = SteamLinkiText.Text
             WebBrowser1.Document.GetElementById("searchButton").InvokeMember("Click")
             Timer1.Enabled = True
@@ -87,7 +87,7 @@ Partial Public Class Program
             SteamLinkiTimerYanlışDoğrulama.Enabled = True
         End If
         Exit Sub
-L0:
+Hata:
         Enabled = True
         BilgiLabel.BackColor = Color.Red
         BilgiLabel.Text = "Arama sayfası yüklenemedi, lütfen tekrar deneyin!"
@@ -96,11 +96,11 @@ L0:
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
-        On Error GoTo L0
+        On Error GoTo Hata
         SteamIDTextEski.Text = WebBrowser1.Document.GetElementById("SteamID32").GetAttribute("value")
         Timer1.Enabled = False
         Exit Sub
-L0:
+Hata:
         Timer1.Enabled = True
 
     End Sub
@@ -127,17 +127,17 @@ L0:
 
     Private Sub SteamLinkiTimerYanlış_Tick(sender As Object, e As EventArgs) Handles SteamLinkiTimerYanlış.Tick
 
-        On Error GoTo L0
+        On Error GoTo Hata
         SteamLinkiTextYanlış.Text = WebBrowser1.Document.Body.InnerText
-L0:
+Hata:
     End Sub
 
     Private Sub SteamLinkiTimerYanlışDoğrulama_Tick(sender As Object, e As EventArgs) Handles SteamLinkiTimerYanlışDoğrulama.Tick
-        Dim h As Object
+        Dim SearchText As Object
         Dim search As Object
         If SteamLinkiTextYanlış.Text = WebBrowser1.Document.Body.InnerText Then
-            h = "Böyle bir kullanıcı bulunmamaktadır."
-            search = InStr(IIf(SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength = 0 Or SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength = Len(SteamLinkiTextYanlış.Text), 1, SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength), SteamLinkiTextYanlış.Text, h, CompareMethod.Text)
+            SearchText = "Böyle bir kullanıcı bulunmamaktadır."
+            search = InStr(IIf(SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength = 0 Or SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength = Len(SteamLinkiTextYanlış.Text), 1, SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength), SteamLinkiTextYanlış.Text, SearchText, CompareMethod.Text)
             If search = 0 Then
             Else
                 SteamLinkiTextYanlış.SelectionStart = search - 1
@@ -152,8 +152,8 @@ L0:
             End If
         End If
         If SteamLinkiTextYanlış.Text = WebBrowser1.Document.Body.InnerText Then
-            h = "Aranan: " + SteamLinkiText.Text + "Kullanıcı Adı:"
-            search = InStr(IIf(SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength = 0 Or SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength = Len(SteamLinkiTextYanlış.Text), 1, SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength), SteamLinkiTextYanlış.Text, h, CompareMethod.Text)
+            SearchText = "Aranan: " + SteamLinkiText.Text + "Kullanıcı Adı:"
+            search = InStr(IIf(SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength = 0 Or SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength = Len(SteamLinkiTextYanlış.Text), 1, SteamLinkiTextYanlış.SelectionStart + SteamLinkiTextYanlış.SelectionLength), SteamLinkiTextYanlış.Text, SearchText, CompareMethod.Text)
             If search = 0 Then
             Else
                 Timer2.Enabled = True
