@@ -18,7 +18,7 @@ Public Class UpdateTests
     End Function
 
     ' Starts the program and answers its two message boxes, while the server holds the newer build or not.
-    Private Function StartUpdate(newerBuild As Boolean, then1 As Action(Of Process)) As Process
+    Private Function StartUpdate(newerBuild As Boolean, whileServing As Action(Of Process)) As Process
         Dim updates = Directory.CreateDirectory(Path.Combine(work, "server/Guncellemeler/Steam ID Finder")).FullName
         File.WriteAllText(Path.Combine(updates, "surum.txt"), "2.0.0")
         If newerBuild Then File.Copy(Path.Combine(Server.Folder, "update/SteamIDFinder.exe"), Path.Combine(updates, "Steam ID Finder.exe"))
@@ -33,7 +33,7 @@ Public Class UpdateTests
                 Threading.Thread.Sleep(1000)
             Next
             Assert.True(program.WaitForExit(10000))
-            then1(program)
+            whileServing(program)
             Return program
         End Using
     End Function

@@ -18,16 +18,16 @@ Namespace Mono.WebKit
             If TypeOf message Is IConstructionCallMessage Then
                 Return EnterpriseServicesHelper.CreateConstructionReturnMessage(message, GetTransparentProxy())
             End If
-            Dim call1 As IMethodCallMessage = message
-            Dim method = target.GetType().GetMethod(call1.MethodName, call1.MethodSignature)
-            Dim returnType = CType(call1.MethodBase, Reflection.MethodInfo).ReturnType
+            Dim methodCall As IMethodCallMessage = message
+            Dim method = target.GetType().GetMethod(methodCall.MethodName, methodCall.MethodSignature)
+            Dim returnType = CType(methodCall.MethodBase, Reflection.MethodInfo).ReturnType
             Try
-                If method IsNot Nothing Then Return New ReturnMessage(method.Invoke(target, call1.Args), Nothing, 0, Nothing, call1)
+                If method IsNot Nothing Then Return New ReturnMessage(method.Invoke(target, methodCall.Args), Nothing, 0, Nothing, methodCall)
             Catch ex As Reflection.TargetInvocationException
-                Return New ReturnMessage(ex.InnerException, call1)
+                Return New ReturnMessage(ex.InnerException, methodCall)
             End Try
             Dim result = If(returnType.IsValueType AndAlso returnType IsNot GetType(Void), Activator.CreateInstance(returnType), Nothing)
-            Return New ReturnMessage(result, Nothing, 0, Nothing, call1)
+            Return New ReturnMessage(result, Nothing, 0, Nothing, methodCall)
         End Function
 
         Public Function CanCastTo(type As Type, o As Object) As Boolean Implements IRemotingTypeInfo.CanCastTo

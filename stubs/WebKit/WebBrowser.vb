@@ -64,7 +64,7 @@ Namespace Mono.WebKit
             If url IsNot Nothing Then Go(url)
         End Sub
 
-        Public Sub Reload(option1 As ReloadOption)
+        Public Sub Reload(reloadOption As ReloadOption)
             Reload()
         End Sub
 
