@@ -18,7 +18,7 @@ Public Class UpdateTests
     End Function
 
     ' Starts the program and answers its two message boxes, while the server holds the newer build or not.
-    Private Function StartUpdate(newerBuild As Boolean, whileServing As Action(Of Process)) As Process
+    Private Sub StartUpdate(newerBuild As Boolean, whileServing As Action)
         Dim updates = Directory.CreateDirectory(Path.Combine(work, "server/Guncellemeler/Steam ID Finder")).FullName
         File.WriteAllText(Path.Combine(updates, "surum.txt"), "2.0.0")
         If newerBuild Then File.Copy(Path.Combine(Server.Folder, "update/SteamIDFinder.exe"), Path.Combine(updates, "Steam ID Finder.exe"))
@@ -33,14 +33,13 @@ Public Class UpdateTests
                 Threading.Thread.Sleep(1000)
             Next
             Assert.True(program.WaitForExit(10000))
-            whileServing(program)
-            Return program
+            whileServing()
         End Using
-    End Function
+    End Sub
 
     <Fact>
     Public Sub DownloadsAndStartsNewerBuildThenDeletesOldOne()
-        StartUpdate(True, Sub(program) Assert.True(Run("xdotool", "search --sync --name ""^Steam ID Finder$""")))
+        StartUpdate(True, Sub() Assert.True(Run("xdotool", "search --sync --name ""^Steam ID Finder$""")))
         Assert.True(File.Exists(Path.Combine(work, "Steam ID Finder 2.0.0.exe")))
         Assert.True(Run("pkill", "-f ""Steam ID Finder 2.0.0.exe"""))
         Threading.Thread.Sleep(5000)
@@ -49,7 +48,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub EndsWhenServerHasNoNewerBuild()
-        StartUpdate(False, Sub(program) Assert.False(Run("pgrep", "-f ""Steam ID Finder 2.0.0.exe""")))
+        StartUpdate(False, Sub() Assert.False(Run("pgrep", "-f ""Steam ID Finder 2.0.0.exe""")))
         Threading.Thread.Sleep(5000)
         Assert.True(File.Exists(Path.Combine(work, "SteamIDFinder.exe")))
     End Sub
